@@ -1,0 +1,50 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test in a fresh current folder (where the login keeps config.txt and the
+''' downloads) and pumps the Windows Forms message queue for the forms under test.
+''' </summary>
+Public MustInherit Class FormTestBase
+    Implements IDisposable
+
+    Protected ReadOnly strFolder As String = Path.Combine(Path.GetTempPath(), "melogin-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly strOldFolder As String = Environment.CurrentDirectory
+
+    Protected Sub New()
+        Directory.CreateDirectory(strFolder)
+        Environment.CurrentDirectory = strFolder
+    End Sub
+
+    Protected Sub WriteConfig(ParamArray strLines() As String)
+        File.WriteAllLines(Path.Combine(strFolder, "config.txt"), strLines)
+    End Sub
+
+    ''' <summary>Pumps messages until the condition holds; False when the time runs out first.</summary>
+    Protected Shared Function PumpUntil(ByVal fnDone As Func(Of Boolean), Optional ByVal intSeconds As Integer = 20) As Boolean
+        Dim datEnd As Date = Date.Now.AddSeconds(intSeconds)
+        While Not fnDone()
+            If Date.Now > datEnd Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+        Return True
+    End Function
+
+    Protected Shared Function ShowLogin() As frmLogIn_bak
+        Dim frmLogin As New frmLogIn_bak
+        frmLogin.Show()
+        PumpUntil(Function() frmLogin.Text.Contains(" Ver "))
+        Return frmLogin
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToList()
+            frmOpen.Close()
+        Next
+        Environment.CurrentDirectory = strOldFolder
+        Try
+            Directory.Delete(strFolder, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+End Class

@@ -1,0 +1,17 @@
+Public Class StartTests
+    Inherits FormTestBase
+
+    <Fact>
+    Public Sub StartShowsTheSavedLogin()
+        WriteConfig("Master English", "1.5", "127.0.0.1:8000", "1918.1862.1000.1090", "109677", "홍길동", "True", "secret")
+
+        Dim frmLogin As frmLogIn_bak = ShowLogin()
+
+        Assert.Equal("Master English  Ver 1.5", frmLogin.Text)
+        Assert.Equal("Master English", frmLogin.txtProgram.Text)
+        Assert.Equal("127.0.0.1:8000", frmLogin.txtHTTPServer.Text)
+        Assert.Equal("홍길동", frmLogin.txtUserName.Text)
+        Assert.True(frmLogin.chkSave.Checked)
+        Assert.Equal("secret", frmLogin.txtPassword.Text)
+    End Sub
+End Class
