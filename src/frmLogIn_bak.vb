@@ -99,7 +99,9 @@ Public Class frmLogIn_bak
         Dim data As Byte()
         ReDim data(1023)
         Try
-            httpReq.GetResponse.GetResponseStream.Read(data, 0, 1024)
+            Using httpResp As WebResponse = httpReq.GetResponse
+                httpResp.GetResponseStream.Read(data, 0, 1024)
+            End Using
         Catch ex As Exception
             Exit Sub
         End Try
