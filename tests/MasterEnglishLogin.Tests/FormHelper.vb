@@ -9,6 +9,7 @@ Public MustInherit Class FormTestBase
 
     Protected ReadOnly strFolder As String = Path.Combine(Path.GetTempPath(), "melogin-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly strOldFolder As String = Environment.CurrentDirectory
+    Private ReadOnly tmrModals As New Timer With {.Interval = 100}
 
     Protected Sub New()
         Directory.CreateDirectory(strFolder)
@@ -30,6 +31,18 @@ Public MustInherit Class FormTestBase
         Return True
     End Function
 
+    ''' <summary>From now on, each modal window that the code under test opens is handed to seen, then closed.</summary>
+    Protected Sub CloseModals(ByVal seen As Action(Of Form))
+        AddHandler tmrModals.Tick,
+            Sub()
+                For Each frmModal As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                    seen(frmModal)
+                    frmModal.Close()
+                Next
+            End Sub
+        tmrModals.Start()
+    End Sub
+
     Protected Shared Function ShowLogin() As frmLogIn_bak
         Dim frmLogin As New frmLogIn_bak
         frmLogin.Show()
@@ -38,6 +51,7 @@ Public MustInherit Class FormTestBase
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        tmrModals.Dispose()
         For Each frmOpen As Form In Application.OpenForms.Cast(Of Form).ToList()
             frmOpen.Close()
         Next

@@ -1,0 +1,73 @@
+Public Class LoginTests
+    Inherits FormTestBase
+
+    Private Shared ReadOnly bytBuild() As Byte = File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ArgsRecorder.exe"))
+
+    Private Function LogIn(ByVal strUserName As String, ByVal strPassword As String, Optional ByVal bManagerMode As Boolean = False) As frmLogIn_bak
+        Dim frmLogin As frmLogIn_bak = ShowLogin()
+        frmLogin.txtProgram.Text = "Master English"
+        frmLogin.txtHTTPServer.Text = strWebServer
+        frmLogin.txtUserName.Text = strUserName
+        frmLogin.txtPassword.Text = strPassword
+        frmLogin.chkManagerMode.Checked = bManagerMode
+        frmLogin.btnOK.PerformClick()
+        Return frmLogin
+    End Function
+
+    <Fact>
+    Public Sub LogInSavesTheBuildsUpdatesTheUserAndStartsTheProgram()
+        CreateDatabase("INSERT INTO 사용자정보 VALUES (1, '홍길동', 'pw', '학생', '길동', 1.0, NULL);
+                        INSERT INTO 버젼관리 VALUES (1, 'Helper', 1.2, NULL, X'414243', 1, NULL, NULL);
+                        INSERT INTO 버젼관리 VALUES (2, 'Master English', 1.5, NULL, @Build, 1, NULL, NULL);", bytBuild)
+
+        Dim frmLogin As frmLogIn_bak = LogIn("홍길동", "pw")
+
+        Dim strArgs As String = Path.Combine(strFolder, "args.txt")
+        Assert.True(PumpUntil(Function() File.Exists(strArgs) AndAlso New FileInfo(strArgs).Length > 0), "the build was not started")
+        Assert.Equal("1.5:홍길동:학생:1:127.0.0.1," & intSqlPort & ":Master English", File.ReadAllText(strArgs))
+        Assert.Equal(bytBuild, File.ReadAllBytes(Path.Combine(strFolder, "Master English홍길동학생.exe")))
+        Assert.Equal(New Byte() {65, 66, 67}, File.ReadAllBytes(Path.Combine(strFolder, "Helper")))
+        Assert.Equal(1.5, CDbl(QueryValue("SELECT 최종버젼 FROM 사용자정보 WHERE ID = 1")))
+        Assert.IsType(Of Date)(QueryValue("SELECT 최근접속 FROM 사용자정보 WHERE ID = 1"))
+        Assert.Equal({"Master English", "1.5", strWebServer}, File.ReadAllLines(Path.Combine(strFolder, "config.txt")).Take(3))
+        Assert.True(frmLogin.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordDownloadsNothingAndEnablesOKAgainEachTime()
+        CreateDatabase("INSERT INTO 사용자정보 VALUES (1, '홍길동', 'pw', '학생', '길동', 1.0, NULL);
+                        INSERT INTO 버젼관리 VALUES (1, 'Master English', 1.5, NULL, @Build, 1, NULL, NULL);", bytBuild)
+        Dim lstCaptions As New List(Of String)
+        CloseModals(Sub(frmModal) lstCaptions.Add(frmModal.Text))
+
+        Dim frmLogin As frmLogIn_bak = LogIn("홍길동", "wrong")
+        Dim swRetries As Stopwatch = Stopwatch.StartNew()
+        frmLogin.btnOK.PerformClick()
+        frmLogin.btnOK.PerformClick()
+
+        Assert.Equal({"입력오류", "입력오류", "입력오류"}, lstCaptions)
+        Assert.InRange(swRetries.Elapsed.TotalSeconds, 0, 30)
+        Assert.True(frmLogin.btnOK.Enabled)
+        Assert.Empty(Directory.GetFiles(strFolder))
+    End Sub
+
+    <Fact>
+    Public Sub DeveloperInManagerModeSeesEveryVersionNewestFirst()
+        CreateDatabase("INSERT INTO 사용자정보 VALUES (1, '김개발', 'pw', '개발자', '개발', 1.0, NULL);
+                        INSERT INTO 버젼관리 VALUES (1, 'Master English', 1.0, NULL, @Build, 1, NULL, NULL);
+                        INSERT INTO 버젼관리 VALUES (2, 'Master English', 1.5, NULL, @Build, 0, NULL, NULL);
+                        INSERT INTO 버젼관리 VALUES (3, 'Helper', 1.5, NULL, X'00', 1, NULL, NULL);", bytBuild)
+        Dim lstRows As New List(Of String)
+        CloseModals(Sub(frmModal)
+                        If TypeOf frmModal Is dlgVersion Then lstRows.AddRange(CType(frmModal, dlgVersion).dgvVersion.Rows.Cast(Of DataGridViewRow).Select(
+                                                       Function(r) String.Join(" ", r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value)))
+                    End Sub)
+
+        Dim frmLogin As frmLogIn_bak = LogIn("김개발", "pw", True)
+
+        Assert.Equal({"3 Helper 1.5", "2 Master English 1.5", "1 Master English 1"}, lstRows)
+        Assert.True(File.Exists(Path.Combine(strFolder, "config.txt")))
+        Assert.False(File.Exists(Path.Combine(strFolder, "Master English.exe")))
+        Assert.True(frmLogin.Visible AndAlso frmLogin.btnOK.Enabled)
+    End Sub
+End Class

@@ -1,0 +1,72 @@
+''' <summary>
+''' The SQL Server stand-in (in this process) and a static web server for DBSetting files,
+''' shared by the log-in tests; the database is made anew for each test.
+''' </summary>
+Friend Module TestServers
+    Private ReadOnly strRoot As String = Path.Combine(Path.GetTempPath(), "melogin-servers-" & Guid.NewGuid().ToString("N"))
+    Public ReadOnly strDatabaseFile As String = Path.Combine(strRoot, "MasterEnglish.db")
+    Public ReadOnly intSqlPort As Integer = StartSqlServer()
+    Public ReadOnly strWebServer As String = StartWebServer()
+
+    Private Function StartSqlServer() As Integer
+        Directory.CreateDirectory(Path.Combine(strRoot, "DBSetting"))
+        Return New SqlServer.TdsServer(strRoot).Start(14339)
+    End Function
+
+    Private Function StartWebServer() As String
+        Dim tcpFree As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        tcpFree.Start()
+        Dim strAddress As String = "127.0.0.1:" & CType(tcpFree.LocalEndpoint, IPEndPoint).Port
+        tcpFree.Stop()
+        Dim listener As New HttpListener
+        listener.Prefixes.Add("http://" & strAddress & "/")
+        listener.Start()
+        Dim thServe As New Threading.Thread(
+            Sub()
+                While True
+                    Dim ctx As HttpListenerContext = listener.GetContext()
+                    Dim strFile As String = Path.Combine(strRoot, ctx.Request.Url.AbsolutePath.TrimStart("/"c))
+                    If File.Exists(strFile) Then
+                        Dim bytBody() As Byte = File.ReadAllBytes(strFile)
+                        ctx.Response.ContentLength64 = bytBody.Length
+                        ctx.Response.OutputStream.Write(bytBody, 0, bytBody.Length)
+                    Else
+                        ctx.Response.StatusCode = 404
+                    End If
+                    ctx.Response.Close()
+                End While
+            End Sub)
+        thServe.IsBackground = True
+        thServe.Start()
+        Return strAddress
+    End Function
+
+    ''' <summary>Serves DBSetting/MasterEnglish.html with this machine's scrambled address and the stand-in's port.</summary>
+    Public Sub PublishAddress()
+        Dim fnScramble As Func(Of String, Integer, String) =
+            Function(strNumber, intDigits) "1" & String.Concat(strNumber.PadLeft(intDigits, "0"c).Select(Function(c) If(c = "0"c, "0", CStr(10 - Val(c)))))
+        File.WriteAllText(Path.Combine(strRoot, "DBSetting", "MasterEnglish.html"),
+                          String.Join(".", "127.0.0.1".Split("."c).Select(Function(o) fnScramble(o, 3))) & "," & fnScramble(intSqlPort.ToString(), 5))
+    End Sub
+
+    ''' <summary>Makes the database from the shipped schema.sql, then runs the inserts, @Build bound to the build.</summary>
+    Public Sub CreateDatabase(ByVal strInserts As String, ByVal bytBuild() As Byte)
+        SqlConnection.ClearAllPools()
+        File.Delete(strDatabaseFile)
+        Using db As New SqliteConnection("Data Source=" & strDatabaseFile)
+            db.Open()
+            Using cmd As New SqliteCommand(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema.sql")) & strInserts, db)
+                cmd.Parameters.AddWithValue("@Build", bytBuild)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        PublishAddress()
+    End Sub
+
+    Public Function QueryValue(ByVal strSQL As String) As Object
+        Using db As New SqliteConnection("Data Source=" & strDatabaseFile)
+            db.Open()
+            Return New SqliteCommand(strSQL, db).ExecuteScalar()
+        End Using
+    End Function
+End Module
