@@ -89,6 +89,7 @@ Public Class frmLogIn_bak
         For i = 0 To strTempPort.Length - 1
             strTempConvert = strTempPort.Substring(i, 1)
             strTempConvert = (10 - Integer.Parse(strTempConvert)).ToString()
+            If strTempConvert = "10" Then strTempConvert = "0"
             strPort &= strTempConvert
         Next i
     End Sub
@@ -174,6 +175,7 @@ Public Class frmLogIn_bak
         Call setIP(strSecIP, strSecPort)
 
         Me.Text = txtProgram.Text & "  " & "Ver " & sglVersion.ToString()
+        Call frmLogIn_Load(sender, e)
 
 
         txtPassword.Focus()
