@@ -31,13 +31,16 @@ Public MustInherit Class FormTestBase
         Return True
     End Function
 
-    ''' <summary>From now on, each modal window that the code under test opens is handed to seen, then closed.</summary>
+    ''' <summary>
+    ''' From now on, each modal window that the code under test opens is handed to seen, then
+    ''' answered with its accept button, or closed when it has none.
+    ''' </summary>
     Protected Sub CloseModals(ByVal seen As Action(Of Form))
         AddHandler tmrModals.Tick,
             Sub()
                 For Each frmModal As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
                     seen(frmModal)
-                    frmModal.Close()
+                    If frmModal.AcceptButton IsNot Nothing Then frmModal.AcceptButton.PerformClick() Else frmModal.Close()
                 Next
             End Sub
         tmrModals.Start()
@@ -47,6 +50,17 @@ Public MustInherit Class FormTestBase
         Dim frmLogin As New frmLogIn_bak
         frmLogin.Show()
         PumpUntil(Function() frmLogin.Text.Contains(" Ver "))
+        Return frmLogin
+    End Function
+
+    Protected Function LogIn(ByVal strUserName As String, ByVal strPassword As String, Optional ByVal bManagerMode As Boolean = False) As frmLogIn_bak
+        Dim frmLogin As frmLogIn_bak = ShowLogin()
+        frmLogin.txtProgram.Text = "Master English"
+        frmLogin.txtHTTPServer.Text = strWebServer
+        frmLogin.txtUserName.Text = strUserName
+        frmLogin.txtPassword.Text = strPassword
+        frmLogin.chkManagerMode.Checked = bManagerMode
+        frmLogin.btnOK.PerformClick()
         Return frmLogin
     End Function
 

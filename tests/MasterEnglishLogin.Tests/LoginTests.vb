@@ -3,17 +3,6 @@ Public Class LoginTests
 
     Private Shared ReadOnly bytBuild() As Byte = File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ArgsRecorder.exe"))
 
-    Private Function LogIn(ByVal strUserName As String, ByVal strPassword As String, Optional ByVal bManagerMode As Boolean = False) As frmLogIn_bak
-        Dim frmLogin As frmLogIn_bak = ShowLogin()
-        frmLogin.txtProgram.Text = "Master English"
-        frmLogin.txtHTTPServer.Text = strWebServer
-        frmLogin.txtUserName.Text = strUserName
-        frmLogin.txtPassword.Text = strPassword
-        frmLogin.chkManagerMode.Checked = bManagerMode
-        frmLogin.btnOK.PerformClick()
-        Return frmLogin
-    End Function
-
     <Fact>
     Public Sub LogInSavesTheBuildsUpdatesTheUserAndStartsTheProgram()
         CreateDatabase("INSERT INTO 사용자정보 VALUES (1, '홍길동', 'pw', '학생', '길동', 1.0, NULL);
@@ -24,7 +13,7 @@ Public Class LoginTests
 
         Dim strArgs As String = Path.Combine(strFolder, "args.txt")
         Assert.True(PumpUntil(Function() File.Exists(strArgs) AndAlso New FileInfo(strArgs).Length > 0), "the build was not started")
-        Assert.Equal("1.5:홍길동:학생:1:127.0.0.1," & intSqlPort & ":Master English", File.ReadAllText(strArgs))
+        Assert.Equal("1.5:홍길동:학생:1:127.0.0.1," & SQL_PORT & ":Master English", File.ReadAllText(strArgs))
         Assert.Equal(bytBuild, File.ReadAllBytes(Path.Combine(strFolder, "Master English홍길동학생.exe")))
         Assert.Equal(New Byte() {65, 66, 67}, File.ReadAllBytes(Path.Combine(strFolder, "Helper")))
         Assert.Equal(1.5, CDbl(QueryValue("SELECT 최종버젼 FROM 사용자정보 WHERE ID = 1")))

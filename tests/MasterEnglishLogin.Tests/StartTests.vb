@@ -14,4 +14,13 @@ Public Class StartTests
         Assert.True(frmLogin.chkSave.Checked)
         Assert.Equal("secret", frmLogin.txtPassword.Text)
     End Sub
+
+    <Fact>
+    Public Sub StartShowsTheSavedProgramsLogo()
+        WriteConfig("DalviTor", "1.0", "127.0.0.1:8000", "", "", "홍길동", "False")
+
+        Dim frmLogin As frmLogIn_bak = ShowLogin()
+
+        Assert.Same(Global.MasterEnglishLogin.My.MyProject.Forms.frmResource.pcbDalviTor.Image, frmLogin.pcbLogo.Image)
+    End Sub
 End Class

@@ -5,12 +5,15 @@
 Friend Module TestServers
     Private ReadOnly strRoot As String = Path.Combine(Path.GetTempPath(), "melogin-servers-" & Guid.NewGuid().ToString("N"))
     Public ReadOnly strDatabaseFile As String = Path.Combine(strRoot, "MasterEnglish.db")
-    Public ReadOnly intSqlPort As Integer = StartSqlServer()
+    ' A port with a 0 digit, and the line that dlgDBSetting writes for 127.0.0.1 and that port.
+    Public Const SQL_PORT As Integer = 10433
+    Public Const ADDRESS_LINE As String = "1983.1000.1000.1009,190677"
+    Private ReadOnly intStarted As Integer = StartSqlServer()
     Public ReadOnly strWebServer As String = StartWebServer()
 
     Private Function StartSqlServer() As Integer
         Directory.CreateDirectory(Path.Combine(strRoot, "DBSetting"))
-        Return New SqlServer.TdsServer(strRoot).Start(14339)
+        Return New SqlServer.TdsServer(strRoot).Start(SQL_PORT)
     End Function
 
     Private Function StartWebServer() As String
@@ -41,12 +44,9 @@ Friend Module TestServers
         Return strAddress
     End Function
 
-    ''' <summary>Serves DBSetting/MasterEnglish.html with this machine's scrambled address and the stand-in's port.</summary>
-    Public Sub PublishAddress()
-        Dim fnScramble As Func(Of String, Integer, String) =
-            Function(strNumber, intDigits) "1" & String.Concat(strNumber.PadLeft(intDigits, "0"c).Select(Function(c) If(c = "0"c, "0", CStr(10 - Val(c)))))
-        File.WriteAllText(Path.Combine(strRoot, "DBSetting", "MasterEnglish.html"),
-                          String.Join(".", "127.0.0.1".Split("."c).Select(Function(o) fnScramble(o, 3))) & "," & fnScramble(intSqlPort.ToString(), 5))
+    ''' <summary>Serves the scrambled address as DBSetting/MasterEnglish.html.</summary>
+    Public Sub PublishAddress(Optional ByVal strLine As String = ADDRESS_LINE)
+        File.WriteAllText(Path.Combine(strRoot, "DBSetting", "MasterEnglish.html"), strLine)
     End Sub
 
     ''' <summary>Makes the database from the shipped schema.sql, then runs the inserts, @Build bound to the build.</summary>
