@@ -39,6 +39,16 @@ Public Class DBSettingTests
     End Sub
 
     <Fact>
+    Public Sub UnreachableDatabaseInManagerModeOpensTheDialog()
+        DropDatabase()
+        CloseModals(Sub(frmModal) lstMessages.Add(frmModal.GetType().Name))
+
+        LogIn("김개발", "pw", True)
+
+        Assert.Equal({"dlgDBSetting"}, lstMessages)
+    End Sub
+
+    <Fact>
     Public Sub NoFileChosenWritesNothing()
         Dim dlg As dlgDBSetting = ShowDialogWith("127", "0", "0", "1", "1433")
         dlg.OK_Button.PerformClick()

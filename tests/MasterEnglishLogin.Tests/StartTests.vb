@@ -16,6 +16,24 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub EnterMovesToThePasswordThenToOKAndCancelCloses()
+        Dim frmLogin As frmLogIn_bak = ShowLogin()
+        Dim fnPressEnter As Action(Of Control) =
+            Sub(ctl) GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {New KeyPressEventArgs(ChrW(13))})
+
+        For Each txtBox As TextBox In {frmLogin.txtUserName, frmLogin.txtProgram, frmLogin.txtHTTPServer}
+            frmLogin.btnCancel.Focus()
+            fnPressEnter(txtBox)
+            Assert.Same(frmLogin.txtPassword, frmLogin.ActiveControl)
+        Next
+        fnPressEnter(frmLogin.txtPassword)
+        Assert.Same(frmLogin.btnOK, frmLogin.ActiveControl)
+
+        frmLogin.btnCancel.PerformClick()
+        Assert.True(frmLogin.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub StartShowsTheSavedProgramsLogo()
         WriteConfig("DalviTor", "1.0", "127.0.0.1:8000", "", "", "홍길동", "False")
 

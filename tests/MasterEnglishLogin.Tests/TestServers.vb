@@ -8,13 +8,12 @@ Friend Module TestServers
     ' A port with a 0 digit, and the line that dlgDBSetting writes for 127.0.0.1 and that port.
     Public Const SQL_PORT As Integer = 10433
     Public Const ADDRESS_LINE As String = "1983.1000.1000.1009,190677"
-    Private ReadOnly intStarted As Integer = StartSqlServer()
     Public ReadOnly strWebServer As String = StartWebServer()
 
-    Private Function StartSqlServer() As Integer
+    Sub New()
         Directory.CreateDirectory(Path.Combine(strRoot, "DBSetting"))
-        Return New SqlServer.TdsServer(strRoot).Start(SQL_PORT)
-    End Function
+        Call New SqlServer.TdsServer(strRoot).Start(SQL_PORT)
+    End Sub
 
     Private Function StartWebServer() As String
         Dim tcpFree As New Sockets.TcpListener(IPAddress.Loopback, 0)
@@ -51,8 +50,7 @@ Friend Module TestServers
 
     ''' <summary>Makes the database from the shipped schema.sql, then runs the inserts, @Build bound to the build.</summary>
     Public Sub CreateDatabase(ByVal strInserts As String, ByVal bytBuild() As Byte)
-        SqlConnection.ClearAllPools()
-        File.Delete(strDatabaseFile)
+        DropDatabase()
         Using db As New SqliteConnection("Data Source=" & strDatabaseFile)
             db.Open()
             Using cmd As New SqliteCommand(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "schema.sql")) & strInserts, db)
@@ -60,6 +58,13 @@ Friend Module TestServers
                 cmd.ExecuteNonQuery()
             End Using
         End Using
+        PublishAddress()
+    End Sub
+
+    ''' <summary>Removes the database, so that the stand-in refuses log-ins to it.</summary>
+    Public Sub DropDatabase()
+        SqlConnection.ClearAllPools()
+        File.Delete(strDatabaseFile)
         PublishAddress()
     End Sub
 
