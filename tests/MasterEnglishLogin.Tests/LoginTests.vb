@@ -3,6 +3,12 @@ Public Class LoginTests
 
     Private Shared ReadOnly bytBuild() As Byte = File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ArgsRecorder.exe"))
 
+    ''' <summary>Waits for the started build (ArgsRecorder) and returns its arguments.</summary>
+    Private Shared Function StartedBuildArguments() As String
+        Assert.True(PumpUntil(Function() File.Exists("args.txt") AndAlso New FileInfo("args.txt").Length > 0), "the build was not started")
+        Return File.ReadAllText("args.txt")
+    End Function
+
     <Fact>
     Public Sub LogInSavesTheBuildsUpdatesTheUserAndStartsTheProgram()
         CreateDatabase("INSERT INTO 사용자정보 VALUES (1, '홍길동', 'pw', '학생', '길동', 1.0, NULL);
@@ -11,15 +17,38 @@ Public Class LoginTests
 
         Dim frmLogin As frmLogIn_bak = LogIn("홍길동", "pw")
 
-        Dim strArgs As String = Path.Combine(strFolder, "args.txt")
-        Assert.True(PumpUntil(Function() File.Exists(strArgs) AndAlso New FileInfo(strArgs).Length > 0), "the build was not started")
-        Assert.Equal("1.5:홍길동:학생:1:127.0.0.1," & SQL_PORT & ":Master English", File.ReadAllText(strArgs))
+        Assert.Equal("1.5:홍길동:학생:1:127.0.0.1," & SQL_PORT & ":Master English", StartedBuildArguments())
         Assert.Equal(bytBuild, File.ReadAllBytes(Path.Combine(strFolder, "Master English홍길동학생.exe")))
         Assert.Equal(New Byte() {65, 66, 67}, File.ReadAllBytes(Path.Combine(strFolder, "Helper")))
         Assert.Equal(1.5, CDbl(QueryValue("SELECT 최종버젼 FROM 사용자정보 WHERE ID = 1")))
         Assert.IsType(Of Date)(QueryValue("SELECT 최근접속 FROM 사용자정보 WHERE ID = 1"))
         Assert.Equal({"Master English", "1.5", strWebServer}, File.ReadAllLines(Path.Combine(strFolder, "config.txt")).Take(3))
         Assert.True(frmLogin.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub AdministratorGetsTheNewestBuildEvenIfNotDownloadableAsTheProgramExe()
+        CreateDatabase("INSERT INTO 사용자정보 VALUES (1, 'admin', 'pw', '관리자', 'A', 1.0, NULL);
+                        INSERT INTO 버젼관리 VALUES (1, 'Master English', 1.5, NULL, X'00', 1, NULL, NULL);
+                        INSERT INTO 버젼관리 VALUES (2, 'Master English', 1.6, NULL, @Build, 0, NULL, NULL);", bytBuild)
+
+        LogIn("admin", "pw")
+
+        Assert.StartsWith("1.6:admin:관리자:1:", StartedBuildArguments())
+        Assert.Equal(bytBuild, File.ReadAllBytes(Path.Combine(strFolder, "Master English.exe")))
+    End Sub
+
+    <Fact>
+    Public Sub UpToDateUserStartsTheSavedBuildWithoutDownloadingIt()
+        CreateDatabase("INSERT INTO 사용자정보 VALUES (1, '홍길동', 'pw', '학생', '길동', 1.5, NULL);
+                        INSERT INTO 버젼관리 VALUES (1, 'Master English', 1.5, NULL, X'00', 1, NULL, NULL);", Nothing)
+        Dim strSaved As String = Path.Combine(strFolder, "Master English홍길동학생.exe")
+        File.WriteAllBytes(strSaved, bytBuild)
+
+        LogIn("홍길동", "pw")
+
+        Assert.StartsWith("1.5:홍길동:학생:1:", StartedBuildArguments())
+        Assert.Equal(bytBuild, File.ReadAllBytes(strSaved))
     End Sub
 
     <Fact>
