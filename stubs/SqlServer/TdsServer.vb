@@ -41,7 +41,7 @@ End Class
 ''' <summary>One client connection: reads TDS messages and answers them.</summary>
 Friend Class TdsSession
 
-    Private Const PACKET_SIZE As Integer = 4096
+    Private Const PACKET_SIZE As Integer = 4096, SERVER_NAME As String = "SQL Server stand-in"
     Private Const DONE_MORE As Short = &H1, DONE_ERROR As Short = &H2, DONE_COUNT As Short = &H10, DONE_ATTN As Short = &H20
     Private Const CMD_SELECT As Short = &HC1, CMD_UPDATE As Short = &HC5
     Private Const TOKEN_DONE As Byte = &HFD, TOKEN_DONEPROC As Byte = &HFE, TOKEN_DONEINPROC As Byte = &HFF
@@ -153,15 +153,13 @@ Friend Class TdsSession
         db = New SqliteConnection("Data Source=" & strFile & ";Version=3")
         db.Open()
         SendTokens(Sub(w)
-                       Dim bytNew() As Byte = Encoding.Unicode.GetBytes(strDatabase), bytOld() As Byte = Encoding.Unicode.GetBytes("master")
-                       w.Write(CByte(&HE3)) : w.Write(CUShort(3 + bytNew.Length + bytOld.Length))
+                       w.Write(CByte(&HE3)) : w.Write(CUShort(3 + 2 * (strDatabase.Length + "master".Length)))
                        w.Write(CByte(1)) : WriteBVarChar(w, strDatabase) : WriteBVarChar(w, "master")
                        w.Write(CByte(&HE3)) : w.Write(CUShort(3 + bytCollation.Length))
                        w.Write(CByte(7)) : w.Write(CByte(bytCollation.Length)) : w.Write(bytCollation) : w.Write(CByte(0))
-                       Dim bytName() As Byte = Encoding.Unicode.GetBytes("SQL Server stand-in")
-                       w.Write(CByte(&HAD)) : w.Write(CUShort(10 + bytName.Length))
+                       w.Write(CByte(&HAD)) : w.Write(CUShort(10 + 2 * SERVER_NAME.Length))
                        w.Write(CByte(1)) : w.Write(New Byte() {&H74, 0, 0, 4})
-                       WriteBVarChar(w, "SQL Server stand-in") : w.Write(New Byte() {11, 0, 8, 52})
+                       WriteBVarChar(w, SERVER_NAME) : w.Write(New Byte() {11, 0, 8, 52})
                        WriteDone(w, TOKEN_DONE, 0, 0, 0)
                    End Sub)
         Return True
