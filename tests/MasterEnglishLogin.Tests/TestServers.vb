@@ -48,7 +48,7 @@ Friend Module TestServers
         File.WriteAllText(Path.Combine(strRoot, "DBSetting", "MasterEnglish.html"), strLine)
     End Sub
 
-    ''' <summary>Makes the database from the shipped schema.sql, then runs the inserts, @Build bound to the build.</summary>
+    ''' <summary>Makes the database from the shipped schema.sql, then runs the inserts, @Build bound to the build (DropDatabase has served the address).</summary>
     Public Sub CreateDatabase(ByVal strInserts As String, ByVal bytBuild() As Byte)
         DropDatabase()
         Using db As New SqliteConnection("Data Source=" & strDatabaseFile)
@@ -58,7 +58,6 @@ Friend Module TestServers
                 cmd.ExecuteNonQuery()
             End Using
         End Using
-        PublishAddress()
     End Sub
 
     ''' <summary>Removes the database, so that the stand-in refuses log-ins to it.</summary>
