@@ -15,6 +15,11 @@ Public Class dlgDBSetting
             Return
         End If
 
+        If "".Equals(txtEncrypt1.Text) Or "".Equals(txtEncrypt2.Text) Or "".Equals(txtEncrypt3.Text) Or "".Equals(txtEncrypt4.Text) Or "".Equals(txtEncryptPort.Text) Then
+            MsgBox("IP와 포트를 올바르게 입력하세요.", vbCritical, "입력오류")
+            Return
+        End If
+
         If MsgBox("입력하신 IP를 새 DBSetting으로 저장하시겠습니까?", vbOKCancel, "저장확인") = vbCancel Then
             Return
         End If
@@ -34,6 +39,7 @@ Public Class dlgDBSetting
 
         Catch ex As Exception
             MsgBox("파일 저장에 실패했습니다.", vbCritical, "저장실패")
+            Return
         End Try
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -139,8 +145,8 @@ Public Class dlgDBSetting
     End Function
 
     ''' <summary>
-    ''' The scrambled boxes are refreshed only when an input box loses focus, and OK saves whatever
-    ''' they hold.
+    ''' The scrambled boxes are refreshed only when an input box loses focus, and OK saves what
+    ''' they hold once none of them is empty.
     ''' </summary>
     Private Sub txtIP1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIP1.Leave
         txtEncrypt1.Text = getEncrypt(txtIP1.Text)

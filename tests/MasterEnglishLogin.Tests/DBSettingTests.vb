@@ -58,9 +58,16 @@ Public Class DBSettingTests
     End Sub
 
     <Fact>
-    Public Sub OutOfRangeOrNonNumericLeavesTheScrambledBoxEmpty()
+    Public Sub OutOfRangeOrNonNumericLeavesTheScrambledBoxEmptyAndWritesNothing()
+        Dim strFile As String = Path.Combine(strFolder, "MasterEnglish.html")
+        File.WriteAllText(strFile, ADDRESS_LINE)
         Dim dlg As dlgDBSetting = ShowDialogWith("10", "256", "1.5", "x", "65536")
 
         Assert.Equal({"1090", "", "", "", ""}, {dlg.txtEncrypt1.Text, dlg.txtEncrypt2.Text, dlg.txtEncrypt3.Text, dlg.txtEncrypt4.Text, dlg.txtEncryptPort.Text})
+        dlg.OpenFileDialog1.FileName = strFile
+        dlg.btnFile.PerformClick()
+        dlg.OK_Button.PerformClick()
+        Assert.Equal("입력오류", lstMessages.Last())
+        Assert.Equal(ADDRESS_LINE, File.ReadAllText(strFile))
     End Sub
 End Class
