@@ -117,7 +117,7 @@ Public Class frmLogIn_bak
 
     Private Sub deleteAlready(ByVal strProgram As String, ByVal strFileName As String)
         For Each strTemp As String In My.Computer.FileSystem.GetFiles(System.Environment.CurrentDirectory)
-            If strTemp.IndexOf(strProgram) >= 0 And strTemp.Equals(strFileName) = False Then
+            If strProgram.Length > 0 And Path.GetFileName(strTemp).IndexOf(strProgram) >= 0 And strTemp.Equals(strFileName) = False Then
                 My.Computer.FileSystem.DeleteFile(strTemp)
             End If
         Next
@@ -213,12 +213,19 @@ Public Class frmLogIn_bak
                 dbc.Open()
                 gstrConn = strTempConn
             Catch ex As Exception
+                btnOK.Enabled = True
                 dlgDBSetting.TopMost = True
                 dlgDBSetting.ShowDialog()
                 Exit Sub
             End Try
         Else
-            dbc.Open()
+            Try
+                dbc.Open()
+            Catch ex As Exception
+                MsgBox("DB서버에 접속할 수 없습니다.", MsgBoxStyle.Critical, "DB서버오류")
+                btnOK.Enabled = True
+                Exit Sub
+            End Try
             gstrConn = strTempConn
         End If
 
@@ -302,7 +309,7 @@ Public Class frmLogIn_bak
         dba.Parameters.AddWithValue("@Program", strProgram.Replace("Test", ""))
 
         dtr = dba.ExecuteReader()
-        Dim strPath As String, bytBinary() As Byte, fst As FileStream
+        Dim strPath As String, bytBinary() As Byte, fst As FileStream, sglProgramVersion As Single = sglVersion
         While dtr.Read()
             If Not IsDBNull(dtr.Item("버젼")) Then
                 If dtr.Item("버젼") > sglVersion Then sglVersion = dtr.Item("버젼")
@@ -328,6 +335,8 @@ Public Class frmLogIn_bak
             Application.DoEvents()
         End While
         dtr.Close()
+        ' sglVersion is the program's own version: the other programs' newer versions must not hide its update.
+        sglVersion = sglProgramVersion
 
 
         If strAuthority <> "개발자" And strAuthority <> "관리자" Then

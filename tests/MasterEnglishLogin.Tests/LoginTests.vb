@@ -52,6 +52,45 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub UserGetsTheProgramsUpdateThoughAnotherProgramIsNewer()
+        CreateDatabase("INSERT INTO 사용자정보 VALUES (1, '홍길동', 'pw', '학생', '길동', 1.5, NULL);
+                        INSERT INTO 버젼관리 VALUES (1, 'Helper', 2.0, NULL, X'00', 1, NULL, NULL);
+                        INSERT INTO 버젼관리 VALUES (2, 'Master English', 1.6, NULL, @Build, 1, NULL, NULL);", bytBuild)
+        File.WriteAllBytes(Path.Combine(strFolder, "Master English홍길동학생.exe"), bytBuild)
+
+        LogIn("홍길동", "pw")
+
+        Assert.StartsWith("1.6:홍길동:학생:1:", StartedBuildArguments())
+        Assert.Equal(1.6, CDbl(QueryValue("SELECT 최종버젼 FROM 사용자정보 WHERE ID = 1")), 5)
+    End Sub
+
+    <Fact>
+    Public Sub NewBuildReplacesOnlyFilesNamedAfterTheProgramInAFolderNamedAfterIt()
+        CreateDatabase("INSERT INTO 사용자정보 VALUES (1, 'admin', 'pw', '관리자', 'A', 1.0, NULL);
+                        INSERT INTO 버젼관리 VALUES (1, 'Helper', 1.2, NULL, X'414243', 1, NULL, NULL);
+                        INSERT INTO 버젼관리 VALUES (2, 'Master English', 1.5, NULL, @Build, 1, NULL, NULL);", bytBuild)
+        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(strFolder, "Master English")).FullName
+        File.WriteAllBytes("Master Englishadmin학생.exe", bytBuild)
+
+        LogIn("admin", "pw")
+
+        StartedBuildArguments()
+        Assert.Equal({"Helper", "Master English.exe", "args.txt", "config.txt"}, Directory.GetFiles(".").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f, StringComparer.Ordinal))
+    End Sub
+
+    <Fact>
+    Public Sub UnreachableDatabaseShowsAMessageAndEnablesOKAgain()
+        PublishAddress("1983.1000.1000.1009,100009") ' 127.0.0.1, port 1, where nothing listens
+        Dim lstCaptions As New List(Of String)
+        CloseModals(Sub(frmModal) lstCaptions.Add(frmModal.Text))
+
+        Dim frmLogin As frmLogIn_bak = LogIn("홍길동", "pw")
+
+        Assert.Equal({"DB서버오류"}, lstCaptions)
+        Assert.True(frmLogin.Visible AndAlso frmLogin.btnOK.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordDownloadsNothingAndEnablesOKAgainEachTime()
         CreateDatabase("INSERT INTO 사용자정보 VALUES (1, '홍길동', 'pw', '학생', '길동', 1.0, NULL);
                         INSERT INTO 버젼관리 VALUES (1, 'Master English', 1.5, NULL, @Build, 1, NULL, NULL);", bytBuild)
