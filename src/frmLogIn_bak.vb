@@ -344,6 +344,8 @@ Public Class frmLogIn_bak
         Else
             strPath = System.Environment.CurrentDirectory & "\" & strProgram & ".exe"
         End If
+        ' The build is saved and started without "Test" in its file name; the folder's name stays as it is.
+        Dim strTarget As String = System.Environment.CurrentDirectory & strPath.Substring(System.Environment.CurrentDirectory.Length).Replace("Test", "")
         If chkLatestVersion.Checked Or strAuthority = "개발자" Or strAuthority = "관리자" Then
             ' 새로운 버전 확인하고 다운로드를 받아야 하는가?
             strSQL = "Select ID, 프로그램명, 버젼, 파일경로, 소스, 다운로드가능, 업로드일자, 비고 "
@@ -377,8 +379,8 @@ Public Class frmLogIn_bak
 
             fstSet = Nothing
             Try
-                Call deleteAlready(strProgram.Replace("Test", ""), strPath.Replace("Test", ""))
-                fstSet = New FileStream(strPath.Replace("Test", ""), FileMode.Create)
+                Call deleteAlready(strProgram.Replace("Test", ""), strTarget)
+                fstSet = New FileStream(strTarget, FileMode.Create)
             Catch ex As Exception
                 Dim CurrentProc As Process = Process.GetCurrentProcess()
                 Dim objProc As Process
@@ -391,7 +393,7 @@ Public Class frmLogIn_bak
                 Next
 
                 Try
-                    fstSet = New FileStream(strPath.Replace("Test", ""), FileMode.Create)
+                    fstSet = New FileStream(strTarget, FileMode.Create)
                 Catch ex2 As Exception
                     dtr.Close()
                     dbc.Close()
@@ -418,7 +420,7 @@ Public Class frmLogIn_bak
         Call saveLogin()
 
         Dim proc As New Process
-        proc.StartInfo.FileName = strPath.Replace("Test", "")
+        proc.StartInfo.FileName = strTarget
         If txtUserName.Text.IndexOf("테스트") >= 0 Or txtUserName.Text.IndexOf("태스트") >= 0 Or txtUserName.Text.ToLower.IndexOf("test") >= 0 Then
             proc.StartInfo.Arguments = sglVersion.ToString() & ":" & strName & ":" & strAuthority & ":" & intID.ToString() & ":" & strIP & ":" & strProgram.Replace("Test", "")
         Else

@@ -69,11 +69,14 @@ Public Class LoginTests
         CreateDatabase("INSERT INTO 사용자정보 VALUES (1, 'admin', 'pw', '관리자', 'A', 1.0, NULL);
                         INSERT INTO 버젼관리 VALUES (1, 'Helper', 1.2, NULL, X'414243', 1, NULL, NULL);
                         INSERT INTO 버젼관리 VALUES (2, 'Master English', 1.5, NULL, @Build, 1, NULL, NULL);", bytBuild)
-        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(strFolder, "Master English")).FullName
+        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(strFolder, "Master English Tests")).FullName
         File.WriteAllBytes("Master Englishadmin학생.exe", bytBuild)
+        Dim lstCaptions As New List(Of String)
+        CloseModals(Sub(frmModal) lstCaptions.Add(frmModal.Text))
 
         LogIn("admin", "pw")
 
+        Assert.Empty(lstCaptions)
         StartedBuildArguments()
         Assert.Equal({"Helper", "Master English.exe", "args.txt", "config.txt"}, Directory.GetFiles(".").Select(Function(f) Path.GetFileName(f)).OrderBy(Function(f) f, StringComparer.Ordinal))
     End Sub
