@@ -96,7 +96,7 @@ Public Class frmLogIn_bak
 
     Private Sub setIPfromHTTP()
         Dim httpReq As HttpWebRequest = WebRequest.Create("http://" & txtHTTPServer.Text.Replace(" ", "") & "/DBSetting/" & strProgram.Replace(" ", "") & ".html")
-        Dim strOriginalPort() As String
+        Dim strIPandPort() As String
         Dim data As Byte()
         ReDim data(1023)
         Try
@@ -108,9 +108,9 @@ Public Class frmLogIn_bak
         End Try
 
         Dim strIPinfo As String = System.Text.Encoding.Default.GetString(data)
-        strOriginalPort = strIPinfo.Split(",")
-        strSecIP = strOriginalPort(0)
-        strSecPort = strOriginalPort(1)
+        strIPandPort = strIPinfo.Split(",")
+        strSecIP = strIPandPort(0)
+        strSecPort = strIPandPort(1)
 
         Call setIP(strSecIP, strSecPort)
     End Sub
@@ -131,7 +131,7 @@ Public Class frmLogIn_bak
         End Try
     End Sub
 
-    Private Sub LoadHelloAPM_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmLogIn_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         Try
             Dim fInfo As New FileInfo(System.Environment.CurrentDirectory & "\config.txt")
             If fInfo.Exists Then
