@@ -164,7 +164,7 @@ Public Class dlgDBSetting
         txtEncrypt4.Text = getEncrypt(txtIP4.Text)
     End Sub
 
-    Private Sub txtEncryptPort_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPort.Leave
+    Private Sub txtPort_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPort.Leave
         txtEncryptPort.Text = getEncryptPort(txtPort.Text)
     End Sub
 
